@@ -2,7 +2,7 @@
 Public Class cMK2DDRAW
     Public PlayFieldBreite, PlayFieldHöhe As Integer
     Private MyForm As Form, MyGraphics As Graphics
-    Private Bilder As New Hashtable
+    Private Bilder As New Dictionary(Of Integer, Image)
     Public Sub Aktiviere(f As Form, a As Boolean, b As Boolean)
         MyForm = f
         PlayFieldBreite = f.ClientSize.Width
