@@ -22,9 +22,9 @@ Public Module WinMain
         End With
 
         Do
-            ' Key code 27 is Escape; the flag is never reset, so the loop ends once this frame is
+            ' The flag is never reset, so the loop ends once this frame is
             ' drawn.
-            If MYUSER.GetKeyAsci() = 27 Then Taste = True
+            If MYUSER.GetKeyAsci() = Keys.Escape Then Taste = True
 
             With MYUSER.MYMK2DDRAW
             .BeginSynchronisation()
