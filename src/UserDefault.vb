@@ -4,7 +4,7 @@ Namespace UserDefault
         Private MyForm As Form, MyKey As Integer
         Public Sub ShowDirectX2DForm()
             MyForm = New Form With {.Text = "DirectX2D"}
-            AddHandler MyForm.KeyPress, Sub(s, e) MyKey = AscW(e.KeyChar)
+            AddHandler MyForm.KeyDown, Sub(s, e) MyKey = e.KeyValue
             MyForm.Show()
         End Sub
         Public Function GetDirectX2DForm() As Form
